@@ -7,7 +7,7 @@ Public Class fmAnmeldung
     Dim cl_Datei As New cl_Datei
     Dim cl_Datenbank As New cl_Datenbank
 
-    Private Sub fmAnmeldung_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.GotFocus
+    Private Sub fmAnmeldung_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.GotFocus, MyBase.Activated
         Dim drZeile As DataRow
         Dim dsTemp As DataSet
         Dim strBenutzer As String

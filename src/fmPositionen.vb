@@ -95,7 +95,7 @@ Public Class fmPositionen
         End If
     End Sub
 
-    Private Sub fmPositionen_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
+    Private Sub fmPositionen_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus, Me.Activated
         pnRechnungsdaten.Location = dpRechnungsdaten
         pnRechnungsdaten.Size = dsiRechnungsdaten
         If boDatenGeladen = False Then
@@ -352,6 +352,14 @@ Public Class fmPositionen
         dtPositionen.Columns.Add(dep)
         dtPositionen.Columns.Add(dra)
         dtPositionen.Columns.Add(dzb)
+
+        dpRechnungsdaten = pnRechnungsdaten.Location
+        dsiRechnungsdaten = pnRechnungsdaten.Size
+        'Kundendetails und Rechnungszusatzdaten öffnen sich unter den Schaltflächen über dem Rechnungsdatenbereich
+        dpKundendetails = New Point(0, btnKundendetails.Bottom)
+        dsiKundendetails = New Size(ClientSize.Width, ClientSize.Height - btnKundendetails.Bottom)
+        dpRechnungszusatzdaten = dpKundendetails
+        dsiRechnungszusatzdaten = dsiKundendetails
 
     End Sub
 
@@ -866,6 +874,8 @@ Public Class fmPositionen
 
     Private Sub btnHide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHide.Click
         If MessageBox.Show("Achtung! Nicht gespeicherte Daten gehen verloren! Wirklich schließen?", "Schließen", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
+            boDatenGeladen = False 'Der nächste Auftrag lädt seinen Kunden neu
+            dtPositionen.Rows.Clear()
             Me.Hide()
         End If
 
