@@ -1,0 +1,5 @@
+Module Programm
+    Sub Main()
+        Application.Run(fmStart)
+    End Sub
+End Module
