@@ -874,9 +874,7 @@ Public Class fmPositionen
 
     Private Sub btnHide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHide.Click
         If MessageBox.Show("Achtung! Nicht gespeicherte Daten gehen verloren! Wirklich schließen?", "Schließen", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
-            boDatenGeladen = False 'Der nächste Auftrag lädt seinen Kunden neu
-            dtPositionen.Rows.Clear()
-            Me.Hide()
+            Me.Close() 'Der nächste Auftrag beginnt mit einem neuen Formular
         End If
 
     End Sub
