@@ -10,6 +10,9 @@ Public Class fmKunden
     End Sub
 
     Private Sub btnNeuerAuftrag_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNeuerAuftrag.Click
+        If lbKunden.SelectedValue Is Nothing Then 'kein Kunde gewählt
+            Exit Sub
+        End If
         'fmPositionen gibt die Elemente wieder frei, sobald sie geladen ist
         DisableElements()
         fmPositionen.lblKundennummer.Text = lbKunden.SelectedValue.ToString

@@ -7,7 +7,7 @@ Public Class fmKundenBearbeiten
         Return New TextBox() {txtFirma1, txtVorname, txtName, txtStrasse, txtPlz, txtOrt, txtTelefon, txtTelefax, txtEMail, txtInternet}
     End Function
 
-    Private Sub fmKundenBearbeiten_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub fmKundenBearbeiten_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim drKunde As DataRow = cl_Datenbank.GetDataSet("SELECT firma1, vorname, name, strasse, plz, ort, telefon, telefax, [e-mail], internet FROM Adressen WHERE Mandant = @p0 AND Nummer = @p1;", _
                                                          cl_Datei.LeseXML("Mandant"), lblKundennummer.Text).Tables(0).Rows(0)
         Dim txtFelder() As TextBox = Felder()
@@ -32,7 +32,7 @@ Public Class fmKundenBearbeiten
     End Sub
 
     Private Sub btnSchliessen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSchliessen.Click
-        Me.Hide()
+        Me.Close() 'der nächste Kunde lädt in ein neues Formular
     End Sub
 
 End Class
