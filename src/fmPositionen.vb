@@ -6,7 +6,7 @@ Public Class fmPositionen
     Dim boRechnungszusatzdaten As Boolean
     Dim boDatenGeladen As Boolean
     Public strMandant As String
-    Dim i As Integer 'Zur berechnung der angezeigten Positionsnummer (zählt nur die Anzahl an Positionen, nicht den Wert der Ganz oben Zeile)
+    Dim i As Integer = 1 'Zur berechnung der angezeigten Positionsnummer (zählt nur die Anzahl an Positionen, nicht den Wert der Ganz oben Zeile)
     Dim strAdresse As String 'Wenn ein Kunde getroffen wurde, wird in dieser Variable die Adressnummer gespeichert
 
     Public dtPositionen As New DataTable 'Datensatz zur Speicherung aller Positionen, die übergeben werden
