@@ -18,25 +18,26 @@ Public Class Auftragserfassung
     Public Sub ServereinstellungenSpeichern()
         Klicke(Forms.fmStart.btnServereinstellungen)
         Dim frmEinstellungen As BrateTia.fmServereinstellungen = Forms.fmServereinstellungen
+        Dim strBenutzer As String = "benutzer" & DateTime.Now.Ticks
         frmEinstellungen.txtServername.Text = "localhost"
         frmEinstellungen.txtDatenbankname.Text = "warenwirtschaft"
-        frmEinstellungen.txtBenutzername.Text = "mobil"
+        frmEinstellungen.txtBenutzername.Text = strBenutzer
         frmEinstellungen.txtPasswort.Text = "mobil"
-        frmEinstellungen.rbMySQL.Checked = True
+        frmEinstellungen.rbMSSQL.Checked = True
         Klicke(frmEinstellungen.btnSpeichern)
         Assert.Equal("Daten gespeichert. Bitte starten Sie die Software neu.", Meldungen.Last)
         Assert.False(frmEinstellungen.Visible)
-        Assert.Equal(Verbindung, cl_Datei.LeseXML("connString"))
 
-        frmEinstellungen.txtServername.Text = ""
-        frmEinstellungen.rbMySQL.Checked = False
+        'wie nach dem Neustart: ein neues Formular zeigt die gespeicherten Werte
+        Forms.fmServereinstellungen = Nothing
         Klicke(Forms.fmStart.btnServereinstellungen)
+        frmEinstellungen = Forms.fmServereinstellungen
         Assert.Equal("localhost", frmEinstellungen.txtServername.Text)
-        Assert.Equal("mobil", frmEinstellungen.txtBenutzername.Text)
-        Assert.True(frmEinstellungen.rbMySQL.Checked)
+        Assert.Equal(strBenutzer, frmEinstellungen.txtBenutzername.Text)
+        Assert.True(frmEinstellungen.rbMSSQL.Checked)
 
         'Ohne Servertyp
-        frmEinstellungen.rbMySQL.Checked = False
+        frmEinstellungen.rbMSSQL.Checked = False
         Klicke(frmEinstellungen.btnSpeichern)
         Assert.StartsWith("Speichern fehlgeschlagen!", Meldungen.Last)
     End Sub
@@ -44,6 +45,11 @@ Public Class Auftragserfassung
     Public Sub Testverbindung()
         Klicke(Forms.fmStart.btnServereinstellungen)
         Dim frmEinstellungen As BrateTia.fmServereinstellungen = Forms.fmServereinstellungen
+        frmEinstellungen.txtServername.Text = "localhost"
+        frmEinstellungen.txtDatenbankname.Text = "warenwirtschaft"
+        frmEinstellungen.txtBenutzername.Text = "mobil"
+        frmEinstellungen.txtPasswort.Text = "mobil"
+        frmEinstellungen.rbMySQL.Checked = True
         Klicke(frmEinstellungen.btnTestverbindung)
         Assert.Equal("Testverbindung erfolgreich!", Meldungen.Last)
         frmEinstellungen.txtPasswort.Text = "falsch"
@@ -262,6 +268,9 @@ Public Class Auftragserfassung
         NeuerAuftrag("10001")
         Dim frmPositionen As BrateTia.fmPositionen = Forms.fmPositionen
         Position(frmPositionen, "Brot 500 g", "1")
+        Klicke(frmPositionen.btnKundendetails)
+        Klicke(frmPositionen.btnKundeBearbeiten)
+        Klicke(Forms.fmKundenBearbeiten.btnSchliessen)
         Klicke(frmPositionen.btnHide, DialogResult.No)
         Assert.True(frmPositionen.Visible)
         Klicke(frmPositionen.btnHide, DialogResult.Yes)
@@ -272,6 +281,9 @@ Public Class Auftragserfassung
         Assert.Equal("HAHN", frmPositionen.lblKunde.Text)
         Assert.Equal("Getränke Hahn", frmPositionen.lblFirma.Text)
         Assert.Equal(0, frmPositionen.dtPositionen.Rows.Count)
+        Klicke(frmPositionen.btnKundendetails)
+        Klicke(frmPositionen.btnKundeBearbeiten)
+        Assert.Equal("Getränke Hahn", Forms.fmKundenBearbeiten.txtFirma1.Text)
     End Sub
 
     Public Sub EinstellungFehlerprotokoll()
