@@ -108,8 +108,7 @@ Public Class Auftragserfassung
 
     Public Sub ArtikelsucheNachNummerUndBezeichnung()
         Anmelden()
-        NeuerAuftrag("10001")
-        Dim frmPositionen As BrateTia.fmPositionen = Forms.fmPositionen
+        Dim frmPositionen As BrateTia.fmPositionen = NeuerAuftrag("10001")
         frmPositionen.cbNummer.Focus()
         Pumpe(100)
         frmPositionen.cbNummer.Text = "500"
@@ -134,8 +133,7 @@ Public Class Auftragserfassung
 
     Public Sub PreisNachVKGruppeUndSonderpreis()
         Anmelden()
-        NeuerAuftrag("10002")
-        Dim frmPositionen As BrateTia.fmPositionen = Forms.fmPositionen
+        Dim frmPositionen As BrateTia.fmPositionen = NeuerAuftrag("10002")
         frmPositionen.cbBezeichnung.Text = "Apfelsaft 1 l"
         frmPositionen.txtAnzahl.Text = "3"
         Klicke(frmPositionen.btnBerechnen)
@@ -143,8 +141,7 @@ Public Class Auftragserfassung
 
         'Kunde 10001: VK1 1,50, Sonderpreis 1,20
         Klicke(frmPositionen.btnHide, DialogResult.Yes)
-        NeuerAuftrag("10001")
-        frmPositionen = Forms.fmPositionen
+        frmPositionen = NeuerAuftrag("10001")
         frmPositionen.cbBezeichnung.Text = "Apfelsaft 1 l"
         frmPositionen.txtAnzahl.Text = "3"
         frmPositionen.txtRabatt.Text = "5"
@@ -156,8 +153,7 @@ Public Class Auftragserfassung
     Public Sub PreisFuerEinkaufEK()
         cl_Datei.SchreibeXML("Auftragsart", "2")
         Anmelden()
-        NeuerAuftrag("10002")
-        Dim frmPositionen As BrateTia.fmPositionen = Forms.fmPositionen
+        Dim frmPositionen As BrateTia.fmPositionen = NeuerAuftrag("10002")
         frmPositionen.cbBezeichnung.Text = "Brot 500 g"
         frmPositionen.txtAnzahl.Text = "1"
         Klicke(frmPositionen.btnBerechnen)
@@ -166,8 +162,7 @@ Public Class Auftragserfassung
 
     Public Sub PositionenSpeichernUndBlaettern()
         Anmelden()
-        NeuerAuftrag("10002")
-        Dim frmPositionen As BrateTia.fmPositionen = Forms.fmPositionen
+        Dim frmPositionen As BrateTia.fmPositionen = NeuerAuftrag("10002")
         Klicke(frmPositionen.btnSpeichern)
         Assert.Equal("Bitte füllen Sie alle relevanten Felder aus.", Meldungen.Last)
         Assert.Equal(0, frmPositionen.dtPositionen.Rows.Count)
@@ -197,8 +192,7 @@ Public Class Auftragserfassung
 
     Public Sub KundendetailsUndKundeBearbeiten()
         Anmelden()
-        NeuerAuftrag("10002")
-        Dim frmPositionen As BrateTia.fmPositionen = Forms.fmPositionen
+        Dim frmPositionen As BrateTia.fmPositionen = NeuerAuftrag("10002")
         Klicke(frmPositionen.btnKundendetails)
         ZeigtAlles(frmPositionen.pnKundendetails)
         Assert.Equal("Getränke Hahn", frmPositionen.lblFirma.Text)
@@ -224,8 +218,7 @@ Public Class Auftragserfassung
 
     Public Sub Rechnungszusatzdaten()
         Anmelden()
-        NeuerAuftrag("10001")
-        Dim frmPositionen As BrateTia.fmPositionen = Forms.fmPositionen
+        Dim frmPositionen As BrateTia.fmPositionen = NeuerAuftrag("10001")
         Klicke(frmPositionen.btnRechnungszusatzdaten)
         ZeigtAlles(frmPositionen.pnRechnungszusatzdaten)
         Assert.Equal(3, frmPositionen.cbZahlungsart.Items.Count)
@@ -242,8 +235,7 @@ Public Class Auftragserfassung
 
     Public Sub AuftragSpeichern()
         Anmelden()
-        NeuerAuftrag("10002")
-        Dim frmPositionen As BrateTia.fmPositionen = Forms.fmPositionen
+        Dim frmPositionen As BrateTia.fmPositionen = NeuerAuftrag("10002")
         Position(frmPositionen, "Brot 500 g", "2")
         Dim intAuftraege As Integer = Convert.ToInt32(Wert("SELECT COUNT(*) FROM Auftrag;"))
 
@@ -265,8 +257,7 @@ Public Class Auftragserfassung
 
     Public Sub SchliessenUndAuftragFuerAnderenKunden()
         Anmelden()
-        NeuerAuftrag("10001")
-        Dim frmPositionen As BrateTia.fmPositionen = Forms.fmPositionen
+        Dim frmPositionen As BrateTia.fmPositionen = NeuerAuftrag("10001")
         Position(frmPositionen, "Brot 500 g", "1")
         Klicke(frmPositionen.btnKundendetails)
         Klicke(frmPositionen.btnKundeBearbeiten)
@@ -276,8 +267,7 @@ Public Class Auftragserfassung
         Klicke(frmPositionen.btnHide, DialogResult.Yes)
         Assert.False(frmPositionen.Visible)
 
-        NeuerAuftrag("10002")
-        frmPositionen = Forms.fmPositionen
+        frmPositionen = NeuerAuftrag("10002")
         Assert.Equal("HAHN", frmPositionen.lblKunde.Text)
         Assert.Equal("Getränke Hahn", frmPositionen.lblFirma.Text)
         Assert.Equal(0, frmPositionen.dtPositionen.Rows.Count)

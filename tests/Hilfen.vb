@@ -67,11 +67,12 @@ Module Hilfen
     End Sub
 
     'Neuer Auftrag für den Kunden mit dieser Nummer, bis fmPositionen seine Daten geladen hat
-    Public Sub NeuerAuftrag(ByVal strNummer As String)
+    Public Function NeuerAuftrag(ByVal strNummer As String) As BrateTia.fmPositionen
         Forms.fmKunden.lbKunden.SelectedValue = strNummer
         Klicke(Forms.fmKunden.btnNeuerAuftrag)
         Warte(Function() Forms.fmKunden.btnNeuerAuftrag.Enabled, "Auftrag geladen")
-    End Sub
+        Return Forms.fmPositionen
+    End Function
 
     Private Sub tmrMeldungen_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrMeldungen.Tick
         For Each frmOffen As Form In Windows.Forms.Application.OpenForms.Cast(Of Form).ToList
