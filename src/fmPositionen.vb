@@ -551,6 +551,7 @@ Public Class fmPositionen
                         boDatenGeladen = False
                         i = 1
                         fmKunden.Show() 'Zurück zur Kundenübersicht
+                        Me.Close() 'Der nächste Auftrag beginnt mit einem neuen Formular
                     Else
                         MessageBox.Show("Es wurden nicht alle Positionen abgeglichen!", "Datenbankabgleich", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
                     End If

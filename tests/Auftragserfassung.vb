@@ -253,6 +253,14 @@ Public Class Auftragserfassung
         Assert.Equal(DateTime.Today, Wert("SELECT Vorgangsdatum FROM Auftrag WHERE Auftrag = @p0;", intAuftrag))
         Assert.Equal(4.4D, Convert.ToDecimal(Wert("SELECT Preis FROM Positionen WHERE Auftrag = @p0 AND Adresse = 2 AND Artikel = 3 AND Anzahl = 2;", intAuftrag)))
         Assert.Equal(0, frmPositionen.dtPositionen.Rows.Count)
+
+        'Zurück zur Kundenübersicht: der nächste Auftrag für einen anderen Kunden beginnt leer mit Position 1
+        Assert.False(frmPositionen.Visible)
+        Assert.Same(Forms.fmKunden, Form.ActiveForm)
+        frmPositionen = NeuerAuftrag("10001")
+        Assert.Equal("KORN", frmPositionen.lblKunde.Text)
+        Assert.Equal("1", frmPositionen.txtPosition.Text)
+        Assert.Equal("", frmPositionen.cbNummer.Text)
     End Sub
 
     Public Sub SchliessenUndAuftragFuerAnderenKunden()
