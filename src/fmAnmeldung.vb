@@ -41,7 +41,7 @@ Public Class fmAnmeldung
         btAnmelden.Enabled = False
         'Abfrage Anmeldename und Passwort
         If Not boAngemeldet Then
-            intResult = cl_Datenbank.HoleMitarbeiterID(cbAnmeldename.SelectedItem.ToString, txtPasswort.Text)
+            intResult = cl_Datenbank.HoleMitarbeiterID(Convert.ToString(cbAnmeldename.SelectedItem), txtPasswort.Text)
             If intResult <> 0 Then
                 'Falls OK: Anmeldename und Passwort in xml-Datei schreiben
                 'Falls OK: Anmeldestatus ändern
@@ -75,8 +75,14 @@ Public Class fmAnmeldung
         If e.KeyChar = ControlChars.Cr Then
             If InStr(txtPasswort.Text.ToLower, "login") > 0 And InStr(txtPasswort.Text.ToLower, "userid") > 0 Then
                 strBenutzer = PruefeBarcode(txtPasswort.Text.ToLower).Split(";"c)
-                cl_Datei.SchreibeXML("letzterBenutzer", cl_Datenbank.GetDataSet("SELECT Anmeldename FROM Mitarbeiter WHERE Mandant = " & _
-                                         cl_Datei.LeseXML("Mandant") & " AND Mitarbeiter = '" & strBenutzer(1).Replace("'", "''") & "' AND Art < 200;").Tables(0).Rows(0).Item(0).ToString)
+                Dim dtMitarbeiter As DataTable = cl_Datenbank.GetDataSet("SELECT Anmeldename FROM Mitarbeiter WHERE Mandant = " & _
+                                         cl_Datei.LeseXML("Mandant") & " AND Mitarbeiter = '" & strBenutzer(1).Replace("'", "''") & "' AND Art < 200;").Tables(0)
+                If dtMitarbeiter.Rows.Count = 0 Then 'kein Mitarbeiter zu dieser Nummer
+                    boAngemeldet = False
+                    MessageBox.Show("Falsche Eingabe!", "Anmeldung", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
+                    Exit Sub
+                End If
+                cl_Datei.SchreibeXML("letzterBenutzer", dtMitarbeiter.Rows(0).Item(0).ToString)
                 boAngemeldet = True
                 fmKunden.Show()
             Else
@@ -90,9 +96,8 @@ Public Class fmAnmeldung
         Dim strLoginDaten As String
         Dim strUser As String
 
-        'Alle '00' aus dem Barcode eliminieren
-        strBarcode = strBarcode.Replace("00", "")
-        strDaten = strBarcode.Split("0"c)
+        'Am Kennwort "userid" trennen, damit die Mitarbeiternummer alle Ziffern behält
+        strDaten = strBarcode.Split(New String() {"userid"}, 2, StringSplitOptions.None)
 
         'This will return LOGINDATA in 1st element
         strLoginDaten = strDaten(0).Replace("00", "")

@@ -30,8 +30,8 @@ Public Class fmPositionen
 
 
     Private Sub txtPosition_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPosition.GotFocus
-        'Text auf angezeigte Position wird gesetzt
-        Me.txtPosition.Text = i.ToString
+        'Neue Position: Text auf die nächste Positionsnummer setzen, eine geblätterte behält ihre Nummer
+        If Me.txtPosition.Text.Trim = "" Then Me.txtPosition.Text = i.ToString
 
     End Sub
 
@@ -613,9 +613,9 @@ Public Class fmPositionen
                         Dim dbSonderpreis As Double = Convert.ToDouble(cl_Datenbank.GetDataSet("SELECT ISNULL(Min(Preis),0) AS Sonderpreis, ISNULL(Max(Rabatt),0) AS Sonderrabatt FROM Rabatt WHERE (Artikel = " & cbNummer.SelectedValue.ToString & " AND (Menge = 0 OR Menge >= " & txtAnzahl.Text & ") AND (Adresse = " & strAdresse & " OR (Art IN (SELECT Art FROM AdrArtVer WHERE Adresse = " & strAdresse & "))));").Tables(0).Rows(0).Item(0))
 
                         If dbvk >= dbSonderpreis And dbSonderpreis > 0.0 Then 'Wenn der Verkaufspreis grösser als der Sonderrabatt, wird dieser als Preis angesehen. Da es Kundenspezifische VK gibt, die entweder grösser oder kleiner als der Sonderpreis sein können, wird hier auch mit der Größe geprüft.
-                            dbEinzelpreis = dbSonderpreis * Convert.ToDouble(txtAnzahl.Text)
+                            dbEinzelpreis = dbSonderpreis
                         Else 'Wenn irgendeine Limitierung in der Datenbank erfolgt ist, wird diese aufgrund der Prüfung auf Null hier nicht berücksichtigt und der Preis angewendet
-                            dbEinzelpreis = dbvk * Convert.ToDouble(txtAnzahl.Text)
+                            dbEinzelpreis = dbvk
                         End If
 
                 End Select

@@ -20,6 +20,7 @@ Public Class fmServereinstellungen
     Private Sub btnTestverbindung_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTestverbindung.Click
         If SpeichereVerbindung(Me.txtServername.Text, Me.txtDatenbankname.Text, Me.txtBenutzername.Text, Me.txtPasswort.Text, ErmittleServertyp) = False Then
             MsgBox("Speichern fehlgeschlagen!" & vbCr & "Ein Fehlerprotokoll wurde erstellt.", MsgBoxStyle.Critical, "Fehler")
+            Exit Sub
         End If
         If cl_Datenbank.SQLConnection(cl_Datei.LeseXML("connString"), ErmittleServertyp) = False Then
             MsgBox("Keine Verbindung zur Datenbank!", MsgBoxStyle.Exclamation)
@@ -127,7 +128,8 @@ Public Class fmServereinstellungen
 
     End Sub
 
-    Private Sub fmServereinstellungen_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub fmServereinstellungen_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
+        If Not Me.Visible Then Exit Sub 'gespeicherte Werte nur beim Öffnen laden, nicht über Eingaben schreiben
         Try
             Me.txtServername.Text = cl_Datei.LeseXML("Server")
             Me.txtDatenbankname.Text = cl_Datei.LeseXML("Datenbank")

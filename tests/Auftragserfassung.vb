@@ -36,10 +36,16 @@ Public Class Auftragserfassung
         Assert.Equal(strBenutzer, frmEinstellungen.txtBenutzername.Text)
         Assert.True(frmEinstellungen.rbMSSQL.Checked)
 
-        'Ohne Servertyp
+        'Ohne Servertyp; wieder aktiviert behält das Formular die Eingaben
         frmEinstellungen.rbMSSQL.Checked = False
+        frmEinstellungen.txtServername.Text = "anderer"
         Klicke(frmEinstellungen.btnSpeichern)
         Assert.StartsWith("Speichern fehlgeschlagen!", Meldungen.Last)
+        Forms.fmStart.Activate()
+        Pumpe()
+        frmEinstellungen.Activate()
+        Pumpe()
+        Assert.Equal("anderer", frmEinstellungen.txtServername.Text)
     End Sub
 
     Public Sub Testverbindung()
@@ -71,6 +77,12 @@ Public Class Auftragserfassung
         Assert.Equal(New Object() {"mueller", "schmidt"}, frmAnmeldung.cbAnmeldename.Items.Cast(Of Object).ToArray)
         Assert.Equal("schmidt", frmAnmeldung.cbAnmeldename.SelectedItem)
 
+        'Kein Benutzer gewählt
+        frmAnmeldung.cbAnmeldename.SelectedIndex = -1
+        Klicke(frmAnmeldung.btAnmelden)
+        Assert.Equal("Falsche Eingabe!", Meldungen.Last)
+        Assert.True(frmAnmeldung.btAnmelden.Enabled)
+
         'Passwort in anderer Schreibweise
         frmAnmeldung.cbAnmeldename.SelectedItem = "mueller"
         frmAnmeldung.txtPasswort.Text = "GEHEIM"
@@ -88,6 +100,14 @@ Public Class Auftragserfassung
     Public Sub Barcodeanmeldung()
         Klicke(Forms.fmStart.btnAnmelden)
         Dim frmAnmeldung As BrateTia.fmAnmeldung = Forms.fmAnmeldung
+        'Nummern ohne Mitarbeiter, eine mit Null, eine ohne Trennnull
+        For Each strBarcode As String In {"LOGIN0USERID10", "LOGINUSERID9"}
+            Meldungen.Clear()
+            frmAnmeldung.txtPasswort.Text = strBarcode
+            Ereignis(frmAnmeldung.txtPasswort, "OnKeyPress", New KeyPressEventArgs(ControlChars.Cr))
+            Assert.Equal("Falsche Eingabe!", Meldungen.LastOrDefault)
+            Assert.False(Forms.fmKunden.Visible)
+        Next
         frmAnmeldung.txtPasswort.Text = "LOGIN0USERID2"
         Ereignis(frmAnmeldung.txtPasswort, "OnKeyPress", New KeyPressEventArgs(ControlChars.Cr))
         Warte(Function() Forms.fmKunden.Visible, "Kundenliste")
@@ -137,7 +157,7 @@ Public Class Auftragserfassung
         frmPositionen.cbBezeichnung.Text = "Apfelsaft 1 l"
         frmPositionen.txtAnzahl.Text = "3"
         Klicke(frmPositionen.btnBerechnen)
-        Assert.Equal((1.3 * 3).ToString, frmPositionen.txtEinzelpreis.Text)
+        Assert.Equal((1.3).ToString, frmPositionen.txtEinzelpreis.Text)
 
         'Kunde 10001: VK1 1,50, Sonderpreis 1,20
         Klicke(frmPositionen.btnHide, DialogResult.Yes)
@@ -146,7 +166,7 @@ Public Class Auftragserfassung
         frmPositionen.txtAnzahl.Text = "3"
         frmPositionen.txtRabatt.Text = "5"
         Klicke(frmPositionen.btnBerechnen)
-        Assert.Equal((1.2 * 3).ToString, frmPositionen.txtEinzelpreis.Text)
+        Assert.Equal((1.2).ToString, frmPositionen.txtEinzelpreis.Text)
         Assert.Equal("Rabatt wird erst in Warenwirtschaft berücksichtigt!", Meldungen.Last)
     End Sub
 
@@ -251,7 +271,7 @@ Public Class Auftragserfassung
         Assert.Equal(2, Convert.ToInt32(Wert("SELECT Adresse1 FROM Auftrag WHERE Auftrag = @p0;", intAuftrag)))
         Assert.Equal(4.9D, Convert.ToDecimal(Wert("SELECT Porto FROM Auftrag WHERE Auftrag = @p0;", intAuftrag)))
         Assert.Equal(DateTime.Today, Wert("SELECT Vorgangsdatum FROM Auftrag WHERE Auftrag = @p0;", intAuftrag))
-        Assert.Equal(4.4D, Convert.ToDecimal(Wert("SELECT Preis FROM Positionen WHERE Auftrag = @p0 AND Adresse = 2 AND Artikel = 3 AND Anzahl = 2;", intAuftrag)))
+        Assert.Equal(2.2D, Convert.ToDecimal(Wert("SELECT Preis FROM Positionen WHERE Auftrag = @p0 AND Adresse = 2 AND Artikel = 3 AND Anzahl = 2;", intAuftrag)))
         Assert.Equal(0, frmPositionen.dtPositionen.Rows.Count)
 
         'Zurück zur Kundenübersicht: der nächste Auftrag für einen anderen Kunden beginnt leer mit Position 1
