@@ -103,7 +103,7 @@ Public Class fmAnmeldung
         strLoginDaten = strDaten(0).Replace("00", "")
 
         'This will return MITARBEITER
-        strUser = strDaten(1).Replace("userid", "")
+        strUser = strDaten(1)
 
         Return strLoginDaten & ";" & strUser
 
