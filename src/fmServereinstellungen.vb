@@ -17,7 +17,7 @@ Public Class fmServereinstellungen
         Me.Hide()
     End Sub
 
-    Private Sub btnTestverbindung_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTestverbindung.Click
+    Private Sub btnTestverbindung_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTestverbindung.Click
         If SpeichereVerbindung(Me.txtServername.Text, Me.txtDatenbankname.Text, Me.txtBenutzername.Text, Me.txtPasswort.Text, ErmittleServertyp) = False Then
             MsgBox("Speichern fehlgeschlagen!" & vbCr & "Ein Fehlerprotokoll wurde erstellt.", MsgBoxStyle.Critical, "Fehler")
             Exit Sub
@@ -87,8 +87,6 @@ Public Class fmServereinstellungen
     ' der Informationen, welche die sich durch Wahl der Option "MySQL" oder 
     ' "MS-SQL" ergeben.
     Private Function ErmittleServertyp() As String
-        Dim str_Servertyp_temp As String = ""
-
         If Me.rbMSSQL.Checked = True Then
             '------------------------------------------------------
             ' MS-SQL-Server
@@ -128,7 +126,7 @@ Public Class fmServereinstellungen
 
     End Sub
 
-    Private Sub fmServereinstellungen_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
+    Private Sub fmServereinstellungen_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         If Not Me.Visible Then Exit Sub 'gespeicherte Werte nur beim Öffnen laden, nicht über Eingaben schreiben
         Try
             Me.txtServername.Text = cl_Datei.LeseXML("Server")
