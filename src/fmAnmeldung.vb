@@ -16,7 +16,6 @@ Public Class fmAnmeldung
             cbAnmeldename.Items.Clear()
             'Anmeldenamen in Tabelle Mitarbeiter holen
             'einspeichern in Combo
-            dsTemp = New DataSet
             dsTemp = cl_Datenbank.HoleMitarbeiter
             For Each drZeile In dsTemp.Tables(0).Rows
                 cbAnmeldename.Items.Add(drZeile(1).ToString)
@@ -70,7 +69,7 @@ Public Class fmAnmeldung
     End Sub
 
     Private Sub txtPasswort_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPasswort.KeyPress
-        Dim strBenutzer() As String = New String(2) {}
+        Dim strBenutzer() As String
 
         If e.KeyChar = ControlChars.Cr Then
             If InStr(txtPasswort.Text.ToLower, "login") > 0 And InStr(txtPasswort.Text.ToLower, "userid") > 0 Then
@@ -92,7 +91,7 @@ Public Class fmAnmeldung
 
     End Sub
     Private Function PruefeBarcode(ByVal strBarcode As String) As String
-        Dim strDaten() As String = New String(2) {}
+        Dim strDaten() As String
         Dim strLoginDaten As String
         Dim strUser As String
 
