@@ -323,10 +323,9 @@ Public Class fmPositionen
     End Sub
 
     Sub ClearFields()
-        Dim dtb As DataTable = Nothing
-        Me.cbNummer.DataSource = dtb
+        Me.cbNummer.DataSource = Nothing
         Me.cbNummer.Refresh()
-        Me.cbBezeichnung.DataSource = dtb
+        Me.cbBezeichnung.DataSource = Nothing
         Me.cbBezeichnung.Refresh()
         Me.txtPosition.Text = ""
         Me.txtAnzahl.Text = ""
@@ -391,7 +390,7 @@ Public Class fmPositionen
 
                 Dim strMitarbeiter_SQL As String 'SQL-Befehl zum ermitteln des Mitarbeiters
 
-                Dim strPositionSQL As String
+                Dim strArtikel As String
                 Dim strAuftragsnummer As String
                 Dim strLager As String
                 Dim strRabatt As String
@@ -488,20 +487,18 @@ Public Class fmPositionen
                                     "0, " & strGRabatt & ");"
 
                 If cl_Datenbank.SQLCommando(strAuftragskopfSQL) Then 'Wenn der Auftragskopf erstellt wurde, dann weiter mit den überragenden Positionsdaten
-                    Dim currentRow As DataRow = Nothing
                     Dim boUebertragerfolgreich As Boolean = False
 
                     For Each dtrow As DataRow In dtPositionen.Rows 'Für jede Zeile in dtPositionen wird eine neuer Datensatz für die DB geschrieben
-                        currentRow = dtrow
-                        strPositionSQL = Me.cl_Datenbank.GetDataSet("SELECT Artikel FROM Artikel WHERE Artikelnummer = '" & Replace(currentRow.Item("Nummer").ToString, "'", "''") & "' AND Mandant = " & strMandant & ";").Tables(0).Rows(0).Item(0).ToString
-                        Dim strAbrechnungseinheit As Integer = Convert.ToInt32(cl_Datenbank.GetDataSet("SELECT ISNULL(Preiseinheit,0) FROM Artikel WHERE Mandant = " & strMandant & " AND Artikel = " & strPositionSQL & ";").Tables(0).Rows(0).Item(0))
-                        If strAbrechnungseinheit = 0 Then
-                            strAbrechnungseinheit = 1
+                        strArtikel = Me.cl_Datenbank.GetDataSet("SELECT Artikel FROM Artikel WHERE Artikelnummer = '" & Replace(dtrow.Item("Nummer").ToString, "'", "''") & "' AND Mandant = " & strMandant & ";").Tables(0).Rows(0).Item(0).ToString
+                        Dim intAbrechnungseinheit As Integer = Convert.ToInt32(cl_Datenbank.GetDataSet("SELECT ISNULL(Preiseinheit,0) FROM Artikel WHERE Mandant = " & strMandant & " AND Artikel = " & strArtikel & ";").Tables(0).Rows(0).Item(0))
+                        If intAbrechnungseinheit = 0 Then
+                            intAbrechnungseinheit = 1
                         End If
                         strAuftragsnummer = cl_Datenbank.GetDataSet("SELECT Auftrag FROM Auftrag WHERE Mandant = " & strMandant & " AND [Update] = '" & strVorgangsdatum & "';").Tables(0).Rows(0).Item(0).ToString
-                        strLager = Me.cl_Datenbank.GetDataSet("SELECT ISNULL(Lagerort1,0) FROM Artikel WHERE Mandant = " & strMandant & " AND Artikel = " & strPositionSQL & ";").Tables(0).Rows(0).Item(0).ToString
+                        strLager = Me.cl_Datenbank.GetDataSet("SELECT ISNULL(Lagerort1,0) FROM Artikel WHERE Mandant = " & strMandant & " AND Artikel = " & strArtikel & ";").Tables(0).Rows(0).Item(0).ToString
 
-                        strRabatt = currentRow.Item("Rabatt").ToString
+                        strRabatt = dtrow.Item("Rabatt").ToString
 
                         If strRabatt = "" Or strRabatt = Nothing Then strRabatt = "0"
 
@@ -509,9 +506,9 @@ Public Class fmPositionen
                         Dim strPreis As String
                         Dim strPos As String
                         Try
-                            strAnzahl = Zahlenwert(currentRow.Item("Anzahl").ToString)
-                            strPreis = Zahlenwert(currentRow.Item("Einzelpreis").ToString)
-                            strPos = Zahlenwert(currentRow.Item("Position").ToString)
+                            strAnzahl = Zahlenwert(dtrow.Item("Anzahl").ToString)
+                            strPreis = Zahlenwert(dtrow.Item("Einzelpreis").ToString)
+                            strPos = Zahlenwert(dtrow.Item("Position").ToString)
                             strRabatt = Zahlenwert(strRabatt)
                         Catch ex As Exception
                             boUebertragerfolgreich = False
@@ -521,15 +518,15 @@ Public Class fmPositionen
                         Dim strPositionenSQL As String = "INSERT INTO Positionen(Adresse, Anzahl, Art, Artikel, Auftrag, Gedruck, Lager, Preis, Preiseinheit, Pos, [Update], Zusatztext1, Rabatt) " & _
                             "VALUES(" & strAdresse & ", " & strAnzahl & ", " & _
                             "0, " & _
-                             strPositionSQL & ", " & _
+                             strArtikel & ", " & _
                              strAuftragsnummer & ", " & _
                             "0, " & _
                             strLager & ", " & _
                             strPreis & ", " & _
-                             strAbrechnungseinheit & ", " & _
+                             intAbrechnungseinheit & ", " & _
                              strPos & ", " & _
                              "'" & strVorgangsdatum & "', " & _
-                             "'" & Replace(currentRow.Item("Zusatzbeschreibung").ToString, "'", "''") & "', " & _
+                             "'" & Replace(dtrow.Item("Zusatzbeschreibung").ToString, "'", "''") & "', " & _
                              strRabatt & ");"
 
                         If cl_Datenbank.SQLCommando(strPositionenSQL) Then 'Wenn Position erfolgreich gespeichert wurde, nehmen wir die nächste in Angriff
@@ -582,18 +579,18 @@ Public Class fmPositionen
 
             Dim dbEinzelpreis As Double = 0.0
             Dim strMandantenAuftragsart As String = cl_Datei.LeseXML("Auftragsart")
-            Dim boVerkauf As Boolean = False 'd.h. Es sollen die EK-Preise verwendet werden.
+            Dim boEinkauf As Boolean = False 'd.h. Es sollen die EK-Preise verwendet werden.
 
             Dim dtLFrechnen As DataTable = Me.cl_Datenbank.GetDataSet("SELECT L_Bestellung, L_Wareneingang FROM Auftrag_Art WHERE Art = " & strMandantenAuftragsart & ";").Tables(0) '->Bestellung oder Wareneingang
 
             If dtLFrechnen.Rows(0).Item(0).ToString = "True" Or dtLFrechnen.Rows(0).Item(0).ToString = "1" Or dtLFrechnen.Rows(0).Item(1).ToString = "True" Or dtLFrechnen.Rows(0).Item(1).ToString = "1" Then
-                boVerkauf = True
+                boEinkauf = True
                 'Nur Bestellung oder WE. Dann EK-Preise verfahren, ansonsten VK.
             Else
-                boVerkauf = False
+                boEinkauf = False
             End If
 
-            If boVerkauf = True Then
+            If boEinkauf = True Then
                 dbEinzelpreis = Convert.ToDouble(cl_Datenbank.GetDataSet("SELECT EK FROM Artikel WHERE Artikel = '" & cbNummer.SelectedValue.ToString & "';").Tables(0).Rows(0).Item(0))
             Else
                 Select Case strMandantenAuftragsart
@@ -601,7 +598,7 @@ Public Class fmPositionen
                     Case "8", "9", "15", "16", "18", "19", "20"
                         Try
                             dbEinzelpreis = Convert.ToDouble(cl_Datenbank.GetDataSet("SELECT EK FROM Artikel WHERE Artikel = '" & cbNummer.SelectedValue.ToString & "';").Tables(0).Rows(0).Item(0))
-                        Catch exekaendert As Exception
+                        Catch ex As Exception
                             dbEinzelpreis = 0.0
                         End Try
                     Case Else 'Hier werden nun die zahlreichen Arten abgefangen, die keinen EK bereich besitzen.
